@@ -1,0 +1,3 @@
+Public Class Frm_protokol
+
+End Class
