@@ -527,7 +527,7 @@ Public Class Form1
                 Bytes(G) = "&H" & (Mid(Txt, f, 2))
                 G = G + 1
             Next f
-            SerialPort1.Write(Bytes, 0, (L_count - 1))
+            SerialPort1.Write(Bytes, 0, L_count)
 
         End If
 
