@@ -29,6 +29,16 @@ Module Boards
         form.Button4.PerformClick()
     End Sub
 
+    ''' <summary>Waits, up to the given seconds, until done says so; what done said last.</summary>
+    Function WaitUntil(done As Func(Of Boolean), seconds As Integer) As Boolean
+        Dim deadline = Date.Now.AddSeconds(seconds)
+        While Not done()
+            If Date.Now > deadline Then Return False
+            Threading.Thread.Sleep(20)
+        End While
+        Return True
+    End Function
+
     Function HexOf(bytes As IEnumerable(Of Byte)) As String
         Return BitConverter.ToString(bytes.ToArray()).Replace("-", " ")
     End Function
@@ -51,13 +61,8 @@ MustInherit Class Board
     ''' </summary>
     Function Receive(expected As String) As String
         Dim count = (expected.Length + 1) \ 3
-        Dim deadline = Date.Now.AddSeconds(5)
-        Dim bytes = Received()
-        While bytes.Length < taken + count AndAlso Date.Now < deadline
-            Threading.Thread.Sleep(20)
-            bytes = Received()
-        End While
-        Dim packet = bytes.Skip(taken).Take(count).ToArray()
+        WaitUntil(Function() Received().Length >= taken + count, 5)
+        Dim packet = Received().Skip(taken).Take(count).ToArray()
         taken += packet.Length
         Return HexOf(packet)
     End Function
@@ -112,10 +117,7 @@ Class ComBoard
 
     Sub New()
         socat = Process.Start("socat", "-u PTY,raw,echo=0,wait-slave,link=" & Port & " OPEN:" & file & ",trunc")
-        Dim deadline = Date.Now.AddSeconds(5)
-        While Not IO.File.Exists(Port) AndAlso Date.Now < deadline
-            Threading.Thread.Sleep(20)
-        End While
+        WaitUntil(Function() IO.File.Exists(Port), 5)
     End Sub
 
     Protected Overrides Function Received() As Byte()

@@ -20,12 +20,12 @@ Public Class ProgramTests
 
     ''' <summary>A window of the program that is not among those already known, waiting up to 20 s.</summary>
     Shared Function NewWindow(known As String()) As String
-        Dim deadline = Date.Now.AddSeconds(20)
-        Do
-            Dim found = Windows().Except(known)
-            If found.Any() OrElse Date.Now > deadline Then Return found.FirstOrDefault()
-            Threading.Thread.Sleep(100)
-        Loop
+        Dim found As String = Nothing
+        WaitUntil(Function()
+                      found = Windows().Except(known).FirstOrDefault()
+                      Return found IsNot Nothing
+                  End Function, 20)
+        Return found
     End Function
 
     <Fact>
@@ -73,11 +73,7 @@ Public Class ProgramTests
         Try
             Using form = Start()
                 form.Button17.PerformClick()
-                Dim deadline = Date.Now.AddSeconds(5)
-                While Not IO.File.Exists(marker) AndAlso Date.Now < deadline
-                    Threading.Thread.Sleep(20)
-                End While
-                Assert.True(IO.File.Exists(marker))
+                Assert.True(WaitUntil(Function() IO.File.Exists(marker), 5))
             End Using
         Finally
             Environment.SetEnvironmentVariable("PATH", path)
