@@ -564,9 +564,9 @@ Public Class Form1
 
     Public Function StringToHex(ByVal text As String) As String
         For i As Integer = 0 To text.Length - 1
-            ' Each character becomes its Asc code in upper-case hex followed by a space: "AB"
-            ' gives "41 42 ".
-            StringToHex += Asc(text.Substring(i, 1)).ToString("x").ToUpper()
+            ' Each character becomes its Asc code in two upper-case hex digits followed by a space:
+            ' "AB" gives "41 42 ".
+            StringToHex += Asc(text.Substring(i, 1)).ToString("x2").ToUpper()
             StringToHex += " "
         Next
         Try
@@ -608,11 +608,11 @@ Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextB
 
     ''' <summary>
     ''' Packet layout: FF, address, font, colour, X, Y, one byte per text character, status,
-    ''' brightness, FD. Fields not yet set during startup leave empty slots between spaces until
-    ''' Form1_Load has set them all.
+    ''' brightness, FD. Empty text leaves no empty slot, so the packet has no text bytes. Fields not
+    ''' yet set during startup leave empty slots between spaces until Form1_Load has set them all.
     ''' </summary>
     Public Sub chisla()
-        txt.Text = "FF " & cmb_adres.Text & " " & mf_font & " " & mf_color & " " & mf_pozX & " " & mf_pozY & " " & mf_counts & " " & mf_stat & " " & mf_yark & " FD"
+        txt.Text = Replace("FF " & cmb_adres.Text & " " & mf_font & " " & mf_color & " " & mf_pozX & " " & mf_pozY & " " & mf_counts & " " & mf_stat & " " & mf_yark & " FD", "  ", " ")
         chisla2()
     End Sub
 
@@ -622,7 +622,7 @@ Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextB
     ''' selected address.
     ''' </summary>
     Public Sub chisla2()
-        txt2.Text = "FF AA " & mf_font & " " & mf_color & " " & mf_pozX & " " & mf_pozY & " " & mf_counts & " " & mf_stat & " " & mf_yark & " FD"
+        txt2.Text = Replace("FF AA " & mf_font & " " & mf_color & " " & mf_pozX & " " & mf_pozY & " " & mf_counts & " " & mf_stat & " " & mf_yark & " FD", "  ", " ")
     End Sub
 
 

@@ -84,6 +84,8 @@ Public Class FormTests
             form.TextBox1.Text = "Ёж A"
             Assert.Equal("FF A2 04 07 E6 34 A8 E6 20 41 01 05 FD", form.txt.Text)
             Assert.Equal("FF AA 04 07 E6 34 A8 E6 20 41 01 05 FD", form.txt2.Text)
+            form.TextBox1.Text = vbTab
+            Assert.Equal("FF A2 04 07 E6 34 09 01 05 FD", form.txt.Text)
         End Using
     End Sub
 

@@ -17,6 +17,9 @@ Public Class SendTests
             form.TextBox1.Text = "Да"
             form.Button2.PerformClick()
             Assert.Equal("FF A0 01 02 00 00 C4 E0 00 FA FD", board.Receive(form.txt.Text))
+            form.TextBox1.Text = ""
+            form.Button2.PerformClick()
+            Assert.Equal("FF A0 01 02 00 00 00 FA FD", board.Receive("FF A0 01 02 00 00 00 FA FD"))
         End Using
     End Sub
 
@@ -51,6 +54,9 @@ Public Class SendTests
 
             form.Button2.PerformClick()
             Assert.Equal("FF A0 01 02 00 00 D2 E5 F1 F2 00 FA FD", board.Receive(form.txt.Text))
+            form.TextBox1.Text = ""
+            form.Button2.PerformClick()
+            Assert.Equal("FF A0 01 02 00 00 00 FA FD", board.Receive("FF A0 01 02 00 00 00 FA FD"))
 
             form.Button12.PerformClick()
             Assert.Equal("Подключить", form.Button12.Text)
