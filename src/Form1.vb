@@ -139,9 +139,17 @@ Public Class Form1
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Button4.Enabled = 0
+        If Not IsNothing(tc) Then tc.Close()
+        tc = Nothing
         ' Ping only checks that the host answers; no TCP connection is made until the first send.
-        ' The call blocks the form, and Button4 stays disabled meanwhile.
-        If My.Computer.Network.Ping(ip_adress.Text) Then
+        ' The call blocks the form, and Button4 stays disabled meanwhile. A host that can't be
+        ' resolved counts as not answering.
+        Dim otvet As Boolean
+        Try
+            otvet = My.Computer.Network.Ping(ip_adress.Text)
+        Catch ex As Exception
+        End Try
+        If otvet Then
             Panel3.Enabled = 1
             Label14.Text = "OK"
             Podkl = "tcp"
@@ -547,7 +555,8 @@ Public Class Form1
             HexArray(i) = Convert.ToByte(hexStringBytes(i), 16)
         Next
         Try
-            ' The client is created on the first send and reused for every later one.
+            ' The client is created on the first send after Подключить and after a failed send, and
+            ' reused for every other one.
             If IsNothing(tc) Then tc = New TcpClient(ip_adress.Text, ip_port.Text)
 
             Dim nwt As NetworkStream = tc.GetStream
@@ -556,6 +565,8 @@ Public Class Form1
 
         Catch ex As Exception
             lbl_podkl.Text = "Проверьте IP адрес и порт!"
+            If Not IsNothing(tc) Then tc.Close()
+            tc = Nothing
 
             Exit Sub
 

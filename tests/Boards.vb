@@ -97,6 +97,12 @@ Class TcpBoard
         Return got.ToArray()
     End Function
 
+    ''' <summary>Closes the link from the board's side; the next connection is taken anew.</summary>
+    Sub Drop()
+        client.Close()
+        client = Nothing
+    End Sub
+
     Public Overrides Sub Dispose()
         If client IsNot Nothing Then client.Close()
         listener.Stop()

@@ -20,6 +20,23 @@ Public Class SendTests
             form.TextBox1.Text = ""
             form.Button2.PerformClick()
             Assert.Equal("FF A0 01 02 00 00 00 FA FD", board.Receive("FF A0 01 02 00 00 00 FA FD"))
+
+            ' The board drops the link: once a send fails, the next one connects again.
+            board.Drop()
+            Assert.True(WaitUntil(Function()
+                                      form.Button2.PerformClick()
+                                      Return form.lbl_podkl.Text = "Проверьте IP адрес и порт!"
+                                  End Function, 5))
+            form.TextBox1.Text = "Да"
+            form.Button2.PerformClick()
+            Assert.Equal(form.txt.Text, board.Receive(form.txt.Text))
+
+            ' Connecting to another IP and port sends there.
+            Using other As New TcpBoard()
+                ConnectTcp(form, other)
+                form.Button2.PerformClick()
+                Assert.Equal(form.txt.Text, other.Receive(form.txt.Text))
+            End Using
         End Using
     End Sub
 
@@ -34,6 +51,12 @@ Public Class SendTests
             form.Button4.PerformClick()
             form.Button2.PerformClick()
             Assert.Equal("Проверьте IP адрес и порт!", form.lbl_podkl.Text)
+
+            form.ip_adress.Text = "127.0.0..1"
+            form.Button4.PerformClick()
+            Assert.Equal("IP устройств не найдено", form.Label14.Text)
+            Assert.False(form.Panel3.Enabled)
+            Assert.True(form.Button4.Enabled)
         End Using
     End Sub
 
