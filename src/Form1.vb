@@ -303,7 +303,12 @@ Public Class Form1
         If Button12.Text = "Подключить" Then
             SerialPort1.PortName = Me.COMPortsBox.Text
             SerialPort1.BaudRate = ComboBox10.Text
-            SerialPort1.Open()
+            Try
+                SerialPort1.Open()
+            Catch ex As Exception
+                lbl_podkl.Text = "Проверьте COM порт!"
+                Exit Sub
+            End Try
             Button12.Text = "Отключить"
             on_com = 1
 
@@ -527,15 +532,20 @@ Public Class Form1
             Me.b_tx.BackColor = Color.SpringGreen
             Timer1.Enabled = 1
             L_count = Len(Txt) / 3
+            ReDim Bytes(L_count)
 
             G = 0
             For f = 1 To Len(Txt) Step 3
                 ' Each "XX " group becomes one byte through the "&H" literal conversion. Bytes
-                ' holds 101 entries, so a packet must be no longer than that.
+                ' is sized to the packet above.
                 Bytes(G) = "&H" & (Mid(Txt, f, 2))
                 G = G + 1
             Next f
-            SerialPort1.Write(Bytes, 0, L_count)
+            Try
+                SerialPort1.Write(Bytes, 0, L_count)
+            Catch ex As Exception
+                lbl_podkl.Text = "Проверьте COM порт!"
+            End Try
 
         End If
 
@@ -614,8 +624,8 @@ Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextB
     Dim tc As TcpClient
     Dim Podkl As String
     Dim Bytes(100) As Byte
-    Dim G As Byte
-    Dim L_count As Byte
+    Dim G As Integer
+    Dim L_count As Integer
 
     ''' <summary>
     ''' Packet layout: FF, address, font, colour, X, Y, one byte per text character, status,

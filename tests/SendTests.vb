@@ -80,10 +80,21 @@ Public Class SendTests
             form.TextBox1.Text = ""
             form.Button2.PerformClick()
             Assert.Equal("FF A0 01 02 00 00 00 FA FD", board.Receive("FF A0 01 02 00 00 00 FA FD"))
+            form.TextBox1.Text = StrDup(300, "Ж")
+            form.Button2.PerformClick()
+            Assert.Equal(form.txt.Text, board.Receive(form.txt.Text))
 
+            ' The adapter is pulled out: a send and a new connect report it.
+            board.Dispose()
+            form.Button2.PerformClick()
+            Assert.Equal("Проверьте COM порт!", form.lbl_podkl.Text)
             form.Button12.PerformClick()
             Assert.Equal("Подключить", form.Button12.Text)
             Assert.Contains("PORT=" & vbLf, IO.File.ReadAllText(IniPath).Replace(vbCr, ""))
+            form.lbl_podkl.Text = "-"
+            form.Button12.PerformClick()
+            Assert.Equal("Подключить", form.Button12.Text)
+            Assert.Equal("Проверьте COM порт!", form.lbl_podkl.Text)
         End Using
     End Sub
 
