@@ -172,7 +172,7 @@ Public Class Form1
     ''' <summary>
     ''' For n rows, TT = 12 + 20·(n−1), so 3 gives 52, and the Y choices run 0..TT. Each item equals
     ''' its index, so SelectedIndex is the Y value itself. Clearing the list drops the selection, so
-    ''' the saved Y is applied again; it must not exceed TT.
+    ''' the saved Y is applied again; a saved Y beyond TT selects TT.
     ''' </summary>
     Private Sub ComboBox5_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox5.SelectedIndexChanged
         ComboBox3.Items.Clear()
@@ -201,7 +201,7 @@ Public Class Form1
         For f = 0 To TT
             ComboBox3.Items.Add(f)
         Next f
-        ComboBox3.SelectedIndex = objIniFile.GetString("FORM", "Y", 0)
+        ComboBox3.SelectedIndex = Math.Min(CLng(objIniFile.GetString("FORM", "Y", 0)), TT)
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -271,7 +271,7 @@ Public Class Form1
 
     ''' <summary>
     ''' Same for X: n gives TT = 30 + 40·(n−1), so 2 gives 70. The X choices run 0..TT and each
-    ''' index equals its X value.
+    ''' index equals its X value; a saved X beyond TT selects TT.
     ''' </summary>
     Private Sub ComboBox6_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox6.SelectedIndexChanged
         ComboBox2.Items.Clear()
@@ -292,7 +292,7 @@ Public Class Form1
         For f = 0 To TT
             ComboBox2.Items.Add(f)
         Next f
-        ComboBox2.SelectedIndex = objIniFile.GetString("FORM", "X", 0)
+        ComboBox2.SelectedIndex = Math.Min(CLng(objIniFile.GetString("FORM", "X", 0)), TT)
     End Sub
 
     Private Sub Button12_Click(sender As Object, e As EventArgs) Handles Button12.Click

@@ -86,6 +86,12 @@ Public Class FormTests
             Assert.Equal("FF AA 04 07 E6 34 A8 E6 20 41 01 05 FD", form.txt2.Text)
             form.TextBox1.Text = vbTab
             Assert.Equal("FF A2 04 07 E6 34 09 01 05 FD", form.txt.Text)
+
+            ' Fewer rows and columns than the saved Y and X select the last Y and X.
+            IO.File.WriteAllText(IniPath, "[FORM]" & vbLf & "X=230" & vbLf & "Y=52" & vbLf)
+            form.ComboBox5.SelectedIndex = 0
+            form.ComboBox6.SelectedIndex = 0
+            Assert.Equal("FF AA 04 07 1E 0C 09 01 05 FD", form.txt2.Text)
         End Using
     End Sub
 
