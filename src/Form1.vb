@@ -444,7 +444,7 @@ Public Class Form1
             Dim Prog As Process = System.Diagnostics.Process.Start("USR-M4-V2.3.4.102.exe")
 
         Catch ex As Exception
-
+            lbl_podkl.Text = "Не найден USR-M4-V2.3.4.102.exe"
         End Try
     End Sub
 
