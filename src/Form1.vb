@@ -441,7 +441,7 @@ Public Class Form1
     Private Sub Button17_Click(sender As Object, e As EventArgs) Handles Button17.Click
 
         Try
-            Dim Prog As Process = System.Diagnostics.Process.Start("USR-M4-V2.3.4.102.exe")
+            System.Diagnostics.Process.Start("USR-M4-V2.3.4.102.exe")
 
         Catch ex As Exception
             lbl_podkl.Text = "Не найден USR-M4-V2.3.4.102.exe"
